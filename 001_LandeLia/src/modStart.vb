@@ -97,9 +97,13 @@ Module modStart
             pDriveSerial = "dada5051"
         End If
 
+        pUrl = pfGet_IniFile("Server", "ApiUrl", "http://messenger.example", gs_IniFileName)
+        sBIZ_SERVER = pfGet_IniFile("Server", "BizServer", "http://link.bizmunja.co.kr/", gs_IniFileName)
+        pBCnf = New BrowserConfig
         pBCnf.HomePage = Get_Homepage()
     End Sub
     Private Sub CommonConfig_Initialize()
+        pCnf = New clsConfigCommon
         With pCnf
             .BizName = "샘플약국"
             .ID = "demo001"

@@ -665,7 +665,7 @@ Module mod_G_Function
                 sFTP_ID = "<FTP_USER>"
                 sFTP_PW = "<FTP_PASSWORD>"
                 sFILE_NAME = String.Empty
-                sFTP_HOST = "ftp://203.0.113.10:9021"
+                sFTP_HOST = pfGet_IniFile("Server", "FtpHost", "ftp://203.0.113.10:9021", gs_IniFileName)
                 sSAVE_DIR = "/UserUpload_Images"
                 sEXTN_TYPE = UCase(Right(sLOCAL_IMAGEFILE, 4))
                 If sEXTN_TYPE = ".BMP" Or sEXTN_TYPE = ".DIB" Then
