@@ -384,10 +384,13 @@ Partial Public Class frmBizMessenger
         End Try
     End Sub
 
-    Private Sub BtnDEDUCT_MouseUpLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
+    Private Sub BtnDEDUCT_MouseUpLeave(ByVal sender As Object, ByVal e As System.EventArgs) _
                                        Handles BtnSEND_YEAR_ADD.MouseUp, BtnSEND_YEAR_DEDUCT.MouseUp, _
                                        BtnSEND_MONTH_ADD.MouseUp, BtnSEND_MONTH_DEDUCT.MouseUp, _
-                                       BtnSEND_DAY_ADD.MouseUp, BtnSEND_DAY_DEDUCT.MouseUp
+                                       BtnSEND_DAY_ADD.MouseUp, BtnSEND_DAY_DEDUCT.MouseUp, _
+                                       BtnSEND_YEAR_ADD.MouseLeave, BtnSEND_YEAR_DEDUCT.MouseLeave, _
+                                       BtnSEND_MONTH_ADD.MouseLeave, BtnSEND_MONTH_DEDUCT.MouseLeave, _
+                                       BtnSEND_DAY_ADD.MouseLeave, BtnSEND_DAY_DEDUCT.MouseLeave
         Dim BtnClick As Button = CType(sender, Button)
         Try
             Select Case BtnClick.Name
@@ -401,7 +404,10 @@ Partial Public Class frmBizMessenger
         End Try
     End Sub
 
-    Private Sub BtnDEDUCT_MouseHover(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BtnDEDUCT_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) _
+                                     Handles BtnSEND_YEAR_ADD.MouseHover, BtnSEND_YEAR_DEDUCT.MouseHover, _
+                                     BtnSEND_MONTH_ADD.MouseHover, BtnSEND_MONTH_DEDUCT.MouseHover, _
+                                     BtnSEND_DAY_ADD.MouseHover, BtnSEND_DAY_DEDUCT.MouseHover
         Dim BtnClick As Button = CType(sender, Button)
         Try
             Select Case BtnClick.Name

@@ -34,6 +34,25 @@ Partial Public Class frmBizMessenger
     Private sFOCUS_TEXTBOX As String = String.Empty
 
     ''' <summary>
+    ''' The box that iTEXT_BOX names, where a special character or the name tag goes.
+    ''' </summary>
+    Private Enum et_BizTextBox
+        BM_NONE = 0
+        BM_BODY = 1
+        BM_ADVERTISEMENT = 2
+        BM_OPT_OUT = 3
+    End Enum
+
+    ''' <summary>
+    ''' The message type that BizSMS_CHANGE switches to.
+    ''' </summary>
+    Private Enum et_BizSMSType
+        etSMS = 0
+        etLMS = 1
+        etMMS = 2
+    End Enum
+
+    ''' <summary>
     ''' InitializeComponent must run before any control field is used. Until then every WithEvents
     ''' field is Nothing and no Handles-clause handler is attached.
     ''' </summary>

@@ -349,7 +349,7 @@ Module mod_G_Function
             Return False
         End Try
     End Function
-    Public Function sprSetChek(ByVal fsSPREAD As AxFPSpreadADO.AxfpSpread, ByVal iCOL As Integer, ByVal iROW As Integer, ByVal bVALUE As Boolean) As Boolean
+    Public Function sprSetChek(ByVal fsSPREAD As AxFPSpreadADO.AxfpSpread, ByVal iCOL As Integer, ByVal iROW As Integer, Optional ByVal bVALUE As Boolean = False) As Boolean
         Try
             With fsSPREAD
                 .Col = iCOL
