@@ -1,0 +1,23 @@
+Imports System.Net
+
+Module modMain
+    ''按Update.ini的UpdatePath下载新版LandeLia.exe, 记录版本后重新启动LandeLia.
+    Sub Main()
+        Dim lsPath As String = My.Application.Info.DirectoryPath & "\"
+        Try
+            Dim lsUrl As String = frifIniWR("DB", "UpdatePath", "", "R")
+            Using loClient As New WebClient
+                Dim lsVersion As String = Mid(loClient.DownloadString(lsUrl & "CheckVersion.txt"), 2, 6)
+                ''等LandeLia结束后才能替换它.
+                Do While Process.GetProcessesByName("LandeLia").Length > 0
+                    Threading.Thread.Sleep(500)
+                Loop
+                loClient.DownloadFile(lsUrl & "LandeLia.exe", lsPath & "LandeLia.exe")
+                frifIniCheckWR("VERSION", "CurrentVersion", lsVersion, "W", lsPath & "CheckVersion.txt")
+            End Using
+        Catch ex As Exception
+            MsgBox("업데이트에 실패하였습니다." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "팜메신저")
+        End Try
+        Process.Start(lsPath & "LandeLia.exe")
+    End Sub
+End Module
