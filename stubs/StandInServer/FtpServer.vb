@@ -38,7 +38,7 @@ Friend Module FtpServer
         Do
             sLine = pReader.ReadLine()
             If sLine Is Nothing Then Exit Do
-            Console.WriteLine(DateTime.Now.ToString("HH:mm:ss") & " FTP " & If(sLine.StartsWith("PASS"), "PASS ...", sLine))
+            If bLOG Then Console.WriteLine(DateTime.Now.ToString("HH:mm:ss") & " FTP " & If(sLine.StartsWith("PASS"), "PASS ...", sLine))
             sArg = If(sLine.Contains(" "), sLine.Substring(sLine.IndexOf(" ") + 1), "")
             Select Case If(bLogin, "", "-") & sLine.Split(" "c)(0).ToUpper
                 Case "-USER"

@@ -11,8 +11,11 @@ Public Module StandInServer
     Friend sDATA_DIR As String
     Private pHttp As HttpListener
     Friend pFtp As Sockets.TcpListener
+    Friend bLOG As Boolean = False
+
 
     Public Sub Main(args As String())
+        bLOG = True
         Start(args(0), CInt(args(1)), CInt(args(2)))
         Console.WriteLine("StandInServer: http://127.0.0.1:" & args(1) & "/, ftp://127.0.0.1:" & args(2) & ", data " & sDATA_DIR)
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
@@ -60,7 +63,7 @@ Public Module StandInServer
         Dim sBody As String = New StreamReader(pContext.Request.InputStream, Encoding.UTF8).ReadToEnd()
         Dim bReply As Byte()
 
-        Console.WriteLine(DateTime.Now.ToString("HH:mm:ss") & " " & pContext.Request.HttpMethod & " " & sPath)
+        If bLOG Then Console.WriteLine(DateTime.Now.ToString("HH:mm:ss") & " " & pContext.Request.HttpMethod & " " & sPath)
         If sPath.StartsWith("/update/") AndAlso File.Exists(DataFile("update", Path.GetFileName(sPath))) Then
             bReply = File.ReadAllBytes(DataFile("update", Path.GetFileName(sPath)))
         ElseIf sPath = "/api/pm_prlogin.php" Then
