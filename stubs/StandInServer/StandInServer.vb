@@ -13,7 +13,6 @@ Public Module StandInServer
     Friend pFtp As Sockets.TcpListener
     Friend bLOG As Boolean = False
 
-
     Public Sub Main(args As String())
         bLOG = True
         Start(args(0), CInt(args(1)), CInt(args(2)))
