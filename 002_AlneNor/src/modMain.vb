@@ -17,7 +17,8 @@ Module modMain
             End Using
         Catch ex As Exception
             MsgBox("업데이트에 실패하였습니다." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "팜메신저")
+        Finally
+            Process.Start(lsPath & "LandeLia.exe")
         End Try
-        Process.Start(lsPath & "LandeLia.exe")
     End Sub
 End Module
