@@ -64,12 +64,12 @@ Namespace AxFPSpreadADO
         End Property
 
         ''' <summary>
-        ''' A check cell holds "1" or "0". In a block the header row is left out.
+        ''' A check cell takes "1" or "0". In a block the header row is left out.
         ''' </summary>
         Public WriteOnly Property Value As String
             Set(ByVal value As String)
                 For Each pCELL As DataGridViewCell In BlockCells()
-                    pCELL.Value = value
+                    SetText(pCELL.ColumnIndex + 1, pCELL.RowIndex + 1, value)
                 Next
             End Set
         End Property
@@ -137,16 +137,23 @@ Namespace AxFPSpreadADO
         End Sub
 
         Public Sub SetText(ByVal col As Integer, ByVal row As Integer, ByVal value As Object)
-            Rows(row - 1).Cells(col - 1).Value = CStr(value)
+            ' An open edit box is closed first, or it would later write its old text back.
+            If IsCurrentCellInEditMode Then EndEdit()
+            Dim pCELL As DataGridViewCell = Rows(row - 1).Cells(col - 1)
+            ' A check cell keeps a Boolean, the value that the check box draws from.
+            pCELL.Value = If(TypeOf pCELL Is DataGridViewCheckBoxCell, CObj(CStr(value) = "1"), CStr(value))
         End Sub
 
         Public Function GetText(ByVal col As Integer, ByVal row As Integer, ByRef value As Object) As Boolean
-            value = CStr(Rows(row - 1).Cells(col - 1).Value)
+            Dim pVALUE As Object = Rows(row - 1).Cells(col - 1).Value
+            value = If(TypeOf pVALUE Is Boolean, IIf(pVALUE, "1", "0"), CStr(pVALUE))
             Return True
         End Function
 
         Public Sub SetActiveCell(ByVal col As Integer, ByVal row As Integer)
             CurrentCell = Rows(row - 1).Cells(col - 1)
+            ClearSelection()
+            CurrentCell.Selected = True
         End Sub
 
         ''' <summary>
@@ -184,7 +191,7 @@ Namespace AxFPSpreadADO
                         Dim pCOL As DataGridViewColumn
                         Select Case sCOL(0)
                             Case "check"
-                                pCOL = New DataGridViewCheckBoxColumn With {.TrueValue = "1", .FalseValue = "0"}
+                                pCOL = New DataGridViewCheckBoxColumn With {.ReadOnly = True}
                             Case "button"
                                 pCOL = New DataGridViewButtonColumn With {.Text = sCOL(2), .UseColumnTextForButtonValue = True}
                             Case Else
@@ -210,6 +217,15 @@ Namespace AxFPSpreadADO
             Next
         End Sub
 
+        ' Mono's DataGridView drops the active cell when its window is made, which for a grid on a
+        ' hidden panel is when the panel is first shown; the cell chosen before is kept.
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            Dim iCOL As Integer = ActiveCol
+            Dim iROW As Integer = ActiveRow
+            MyBase.OnHandleCreated(e)
+            If iROW > 0 Then SetActiveCell(iCOL, iROW)
+        End Sub
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             If bREDRAW Then MyBase.OnPaint(e)
         End Sub
@@ -219,17 +235,16 @@ Namespace AxFPSpreadADO
             If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then RaiseEvent ClickEvent(Me, New _DSpreadEvents_ClickEvent(e.ColumnIndex + 1, e.RowIndex + 1))
         End Sub
 
+        ' Check cells are read-only, so a click turns the value over here and OnCellValueChanged
+        ' tells of it.
         Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
-            If e.RowIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
+            If e.RowIndex < 0 Then Exit Sub
+            If TypeOf Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
                 RaiseEvent ButtonClicked(Me, New _DSpreadEvents_ButtonClickedEvent(e.ColumnIndex + 1, e.RowIndex + 1))
+            ElseIf TypeOf Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
+                SetText(e.ColumnIndex + 1, e.RowIndex + 1, IIf(CBool(Rows(e.RowIndex).Cells(e.ColumnIndex).Value), "0", "1"))
             End If
-        End Sub
-
-        ' A check box a person ticks is committed at once, so its ButtonClicked comes with the click.
-        Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
-            MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
 
         Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
@@ -256,15 +271,24 @@ Namespace AxFPSpreadADO
             AddHandler e.Control.KeyDown, AddressOf Cell_KeyDown
         End Sub
 
+        ' A key that starts editing has already reached the editing box, which raised the event.
         Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
-            Cell_KeyPress(Me, e)
+            If Not IsCurrentCellInEditMode Then Cell_KeyPress(Me, e)
             If Not e.Handled Then MyBase.OnKeyPress(e)
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
-            Cell_KeyDown(Me, e)
+            If Not IsCurrentCellInEditMode Then Cell_KeyDown(Me, e)
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
+
+        ' Enter ends the edit and stays on the cell; the handlers see it as keyAscii 13.
+        Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+            If keyData <> Keys.Enter Then Return MyBase.ProcessDialogKey(keyData)
+            EndEdit()
+            Cell_KeyPress(Me, New KeyPressEventArgs(ChrW(13)))
+            Return True
+        End Function
 
         Private Sub Cell_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
             Dim pARGS As New _DSpreadEvents_KeyPressEvent(AscW(e.KeyChar))
@@ -273,7 +297,7 @@ Namespace AxFPSpreadADO
         End Sub
 
         Private Sub Cell_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-            Dim pARGS As New _DSpreadEvents_KeyDownEvent(e.KeyValue, CInt(e.Modifiers) >> 16)
+            Dim pARGS As New _DSpreadEvents_KeyDownEvent(CInt(e.KeyCode), CInt(e.Modifiers) >> 16)
             RaiseEvent KeyDownEvent(Me, pARGS)
             If pARGS.keyCode = 0 Then
                 e.Handled = True
