@@ -3,7 +3,8 @@ Imports System.Net
 Module modMain
     ''按Update.ini的UpdatePath下载新版LandeLia.exe, 记录版本后重新启动LandeLia.
     Sub Main()
-        Dim lsPath As String = My.Application.Info.DirectoryPath & "\"
+        ' Not "\": Mono looks for LandeLia's libkernel32.so and .exe.config beside the path it is started by.
+        Dim lsPath As String = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar
         Try
             Dim lsUrl As String = frifIniWR("DB", "UpdatePath", "", "R")
             Using loClient As New WebClient
