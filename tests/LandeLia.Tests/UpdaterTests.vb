@@ -25,7 +25,6 @@ Public Class UpdaterTests
     Private Sub RunAlneNor(sUrl As String)
         File.WriteAllText(Path.Combine(sDir, "Update.ini"), "[DB]" & vbCrLf & "UpdatePath=" & sUrl & vbCrLf)
         Dim pInfo As New ProcessStartInfo("mono", "AlneNor.exe") With {.WorkingDirectory = sDir, .UseShellExecute = False, .RedirectStandardError = True}
-        pInfo.EnvironmentVariables("MONO_IOMAP") = "all"
         pInfo.EnvironmentVariables.Remove("DISPLAY")
         Using pProc As Process = Process.Start(pInfo)
             If Not pProc.WaitForExit(60000) Then pProc.Kill()
