@@ -55,7 +55,7 @@ Public Class frmExcelImport
     '행삭제 메뉴 클릭시
     Private Sub DeleteRow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteRow.Click
         If gvEXCEL.Rows(iROW_INDEX).IsNewRow = False Then
-            gvEXCEL.Rows.RemoveAt(iROW_INDEX)
+            CType(gvEXCEL.Rows(iROW_INDEX).DataBoundItem, DataRowView).Delete()
         End If
     End Sub
 
@@ -70,7 +70,7 @@ Public Class frmExcelImport
         If gvEXCEL.SelectedCells.Count = 0 Then Exit Sub
         Dim iIndex As Integer = gvEXCEL.SelectedCells(0).RowIndex
         If gvEXCEL.Rows(iIndex).IsNewRow = False Then
-            gvEXCEL.Rows.RemoveAt(iIndex)
+            CType(gvEXCEL.Rows(iIndex).DataBoundItem, DataRowView).Delete()
         End If
     End Sub
     Private Sub btnDELETE_ROW_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnDELETE_ROW.MouseDown
