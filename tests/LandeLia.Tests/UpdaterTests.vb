@@ -3,7 +3,7 @@ Imports Xunit
 
 ' AlneNor end to end against the stand-in server: a copy of AlneNor.exe runs in a folder of its own,
 ' without a display, so its message box throws instead of waiting. Each LandeLia.exe there is a shell
-' script that leaves a file started.<name> when run.
+' script that leaves a file started.<name> when run (the download keeps the local file's execute bit).
 <Collection("StandIn")>
 Public Class UpdaterTests
     Private ReadOnly pServer As StandInFixture
