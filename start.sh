@@ -25,7 +25,9 @@ for _ in range(100):
     except OSError:
         time.sleep(0.1)
 PY
-export PATH="$PWD/stubs/MsiExec:$PATH" MONO_IOMAP=all
+# LandeLia starts AlneNor by a path with a backslash, from which Mono can't tell its folder:
+# LD_LIBRARY_PATH lets it find libkernel32.so all the same.
+export PATH="$PWD/stubs/MsiExec:$PATH" MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/bin"
 mono bin/LandeLia.exe
 # After an update LandeLia hands over to AlneNor, which starts LandeLia again: wait for both.
 while pgrep -f "bin/(LandeLia|AlneNor).exe" >/dev/null; do sleep 1; done

@@ -1,6 +1,7 @@
 /* Stand-in for Windows' kernel32: GetPrivateProfileStringA and WritePrivateProfileStringA only,
  * the INI functions that the program's Declare lines call. Built by build.sh as libkernel32.so
- * beside each exe, where Mono finds it for both "kernel32" and "kernel32.dll".
+ * beside each exe, where Mono finds it for "kernel32" (and for "kernel32.dll" through the dllmap
+ * in LandeLia's App.config).
  * Sections and keys match without regard to case; a backslash in the path is a separator. */
 #include <stdio.h>
 #include <stdlib.h>
