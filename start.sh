@@ -30,4 +30,4 @@ PY
 export PATH="$PWD/stubs/MsiExec:$PATH" MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/bin"
 mono bin/LandeLia.exe
 # After an update LandeLia hands over to AlneNor, which starts LandeLia again: wait for both.
-while pgrep -f "bin/(LandeLia|AlneNor).exe" >/dev/null; do sleep 1; done
+while pgrep -f "bin.(LandeLia|AlneNor)\.exe" >/dev/null; do sleep 1; done
