@@ -13,7 +13,10 @@ Module modMain
                 Do While Process.GetProcessesByName("LandeLia").Length > 0
                     Threading.Thread.Sleep(500)
                 Loop
-                loClient.DownloadFile(lsUrl & "LandeLia.exe", lsPath & "LandeLia.exe")
+                ''下载完毕后才替换, 失败时旧的LandeLia.exe留下.
+                loClient.DownloadFile(lsUrl & "LandeLia.exe", lsPath & "LandeLia.exe.tmp")
+                IO.File.Delete(lsPath & "LandeLia.exe")
+                IO.File.Move(lsPath & "LandeLia.exe.tmp", lsPath & "LandeLia.exe")
                 frifIniCheckWR("VERSION", "CurrentVersion", lsVersion, "W", lsPath & "CheckVersion.txt")
             End Using
         Catch ex As Exception

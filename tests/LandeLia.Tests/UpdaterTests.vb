@@ -2,8 +2,9 @@ Imports System.IO
 Imports Xunit
 
 ' AlneNor end to end against the stand-in server: a copy of AlneNor.exe runs in a folder of its own,
-' without a display, so its message box throws instead of waiting. Each LandeLia.exe there is a shell
-' script that leaves a file started.<name> when run (the download keeps the local file's execute bit).
+' without a display, so its message box throws instead of waiting. The local LandeLia.exe is a shell
+' script that leaves started.local when run; the served one is the MsiExec stand-in, a program that
+' leaves MsiExec.log beside it when run (a downloaded file has no execute bit).
 <Collection("StandIn")>
 Public Class UpdaterTests
     Private ReadOnly pServer As StandInFixture
@@ -21,8 +22,9 @@ Public Class UpdaterTests
         Process.Start("chmod", "+x " & Path.Combine(sDir, "LandeLia.exe")).WaitForExit()
     End Sub
 
-    ' Runs AlneNor with Update.ini's UpdatePath set to sUrl; returns once LandeLia.exe has been started.
-    Private Sub RunAlneNor(sUrl As String)
+    ' Runs AlneNor with Update.ini's UpdatePath set to sUrl; tells whether LandeLia.exe was started,
+    ' by the file sTrace that it leaves.
+    Private Function RunAlneNor(sUrl As String, sTrace As String) As Boolean
         File.WriteAllText(Path.Combine(sDir, "Update.ini"), "[DB]" & vbCrLf & "UpdatePath=" & sUrl & vbCrLf)
         Dim pInfo As New ProcessStartInfo("mono", "AlneNor.exe") With {.WorkingDirectory = sDir, .UseShellExecute = False, .RedirectStandardError = True}
         pInfo.EnvironmentVariables.Remove("DISPLAY")
@@ -30,24 +32,31 @@ Public Class UpdaterTests
             If Not pProc.WaitForExit(60000) Then pProc.Kill()
         End Using
         For i As Integer = 1 To 50
-            If Directory.GetFiles(sDir, "started.*").Length > 0 Then Exit For
+            If File.Exists(Path.Combine(sDir, sTrace)) Then Return True
             Threading.Thread.Sleep(100)
         Next
-    End Sub
+    End Function
 
     <Fact>
     Public Sub NewerVersionReplacesLandeLiaAndIsRecorded()
         Dim sServed As String = Path.Combine(pServer.DataFolder, "update", "LandeLia.exe")
-        File.WriteAllText(sServed, "#!/bin/sh" & vbLf & "touch started.served" & vbLf)
-        RunAlneNor(pServer.UpdateUrl)
-        Assert.Equal(File.ReadAllText(sServed), File.ReadAllText(Path.Combine(sDir, "LandeLia.exe")))
+        File.Copy(Path.Combine(Path.GetDirectoryName(GetType(UpdaterTests).Assembly.Location), "MsiExecStandIn.exe"), sServed, True)
+        Assert.True(RunAlneNor(pServer.UpdateUrl, "MsiExec.log"))
+        Assert.Equal(File.ReadAllBytes(sServed), File.ReadAllBytes(Path.Combine(sDir, "LandeLia.exe")))
         Assert.Contains("CurrentVersion=100000", File.ReadAllText(Path.Combine(sDir, "CheckVersion.txt")))
-        Assert.True(File.Exists(Path.Combine(sDir, "started.served")))
+    End Sub
+
+    <Fact>
+    Public Sub ProgramFileNotServedKeepsLandeLiaAndVersion()
+        File.Delete(Path.Combine(pServer.DataFolder, "update", "LandeLia.exe"))
+        Dim sLocal As String = File.ReadAllText(Path.Combine(sDir, "LandeLia.exe"))
+        Assert.True(RunAlneNor(pServer.UpdateUrl, "started.local"))
+        Assert.Equal(sLocal, File.ReadAllText(Path.Combine(sDir, "LandeLia.exe")))
+        Assert.Contains("CurrentVersion=099999", File.ReadAllText(Path.Combine(sDir, "CheckVersion.txt")))
     End Sub
 
     <Fact>
     Public Sub ServerAwayStillStartsLandeLia()
-        RunAlneNor("http://127.0.0.1:1/")   ' nothing listens on port 1
-        Assert.True(File.Exists(Path.Combine(sDir, "started.local")))
+        Assert.True(RunAlneNor("http://127.0.0.1:1/", "started.local"))   ' nothing listens on port 1
     End Sub
 End Class
