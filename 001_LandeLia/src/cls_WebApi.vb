@@ -218,7 +218,7 @@ Public Class cls_WebApi
                         .phmem_orgid2 = arr(6)
                         .phmem_orgid3 = arr(7)
                         .phmem_webid = vID
-                        .smsid = ("PWBS_" & arr(10))
+                        .smsid = IIf(arr(10) = "", "", "PWBS_" & arr(10))
                         .smspwd = arr(11)
 
                         aLoginResult.MainStartURL = pUrl & "/" & arr(9)

@@ -132,6 +132,7 @@ Partial Public Class frmBizMessenger
             
             Try
                 frmOBJEXCEL.gvEXCEL.DataSource = dsDATASET.Tables(0)
+                dsDATATABLE = Nothing
                 frmOBJEXCEL.ShowDialog(Me)
 
                 If Not IsNothing(dsDATATABLE) Then

@@ -575,6 +575,7 @@ Partial Public Class frmBizMessenger
                 Dim frmList As New frmContactPointList
                 ' TopMost is copied so the dialog is not hidden behind this form.
                 frmList.TopMost = TopMost
+                dsDATATABLE = Nothing
                 frmList.ShowDialog(Me)
 
                 ' The table is read only after the dialog closes.

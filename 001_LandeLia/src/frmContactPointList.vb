@@ -22,6 +22,10 @@ Public Class frmContactPointList
         bSET_DRUGSTORE = False
     End Sub
 
+    Private Sub fpsDRUGSTORE_ButtonClicked(sender As Object, e As _DSpreadEvents_ButtonClickedEvent) Handles fpsDRUGSTORE.ButtonClicked
+        If e.col = 1 And bSET_DRUGSTORE = False Then Call DRUGSTORELIST_COUNT()
+    End Sub
+
 
     Private Sub fpsJIBU_ClickEvent(sender As Object, e As _DSpreadEvents_ClickEvent) Handles fpsJIBU.ClickEvent
 

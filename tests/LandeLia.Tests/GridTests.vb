@@ -115,6 +115,8 @@ Public Class ContactGridTests
             Application.DoEvents()
             GridTests.ClickCell(pfmLIST.fpsJIBU, 2, 1)
             GridTests.ClickCell(pfmLIST.fpsBUNHOE, 2, 1)
+            GridTests.ClickCell(pfmLIST.fpsDRUGSTORE, 1, 1)
+            Assert.Equal("1/2", pfmLIST.lblDRUGSTORE_CNT.Text)
             pfmLIST.chkDRUGSTORE.CheckState = CheckState.Checked
             Assert.Equal("2/2", pfmLIST.lblDRUGSTORE_CNT.Text)
             pfmLIST.btnOK.PerformClick()

@@ -17,6 +17,16 @@ Public Class ServerTests
         pForm = New frmBizMessenger
     End Sub
 
+    Private sOpenFile As String
+
+    Private Shared Function AllControls(pParent As Control) As List(Of Control)
+        AllControls = New List(Of Control)
+        For Each pChild As Control In pParent.Controls
+            AllControls.Add(pChild)
+            AllControls.AddRange(AllControls(pChild))
+        Next
+    End Function
+
     Private Function CallForm(sName As String, ParamArray arrArgs As Object()) As Object
         Dim pMethod As MethodInfo = GetType(frmBizMessenger).GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance)
         Using pTimer As New Timer With {.Interval = 100}
@@ -25,6 +35,13 @@ Public Class ServerTests
                     For Each pOpen As Form In Application.OpenForms.Cast(Of Form).ToList
                         If pOpen.GetType.Name = "MessageBoxForm" Then pOpen.Close()
                         If TypeOf pOpen Is frmInputBox Then CType(pOpen, frmInputBox).txtINPUT_DATA.Text = "인사" : CType(pOpen, frmInputBox).btnOK.PerformClick()
+                        If TypeOf pOpen Is frmExcelImport Or TypeOf pOpen Is frmContactPointList Then pOpen.Close()
+                        ' Mono's open-file dialog: the file name box is its editable combo.
+                        If pOpen.GetType.Name = "DialogForm" Then
+                            Dim pControls As List(Of Control) = AllControls(pOpen)
+                            pControls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown And c.GetType Is GetType(ComboBox)).Text = sOpenFile
+                            pControls.OfType(Of Button).First(Function(c) c.Text.Contains("Open")).PerformClick()
+                        End If
                     Next
                 End Sub
             pTimer.Start()
@@ -73,9 +90,11 @@ Public Class ServerTests
     End Sub
 
     <Theory>
-    <InlineData("sms1111", 1, "김약사 님")>
-    <InlineData("wrong", -1, "로그인 실패")>
-    Public Sub BizMessengerLogin_ChecksSmsAccount(sPW As String, iExpected As Integer, sLabel As String)
+    <InlineData("demo001", "1111", "sms1111", 1, "김약사 님")>
+    <InlineData("demo001", "1111", "wrong", -1, "로그인 실패")>
+    <InlineData("demo002", "2222", "", 0, "미가입회원")>
+    Public Sub BizMessengerLogin_ChecksSmsAccount(sID As String, sPassword As String, sPW As String, iExpected As Integer, sLabel As String)
+        cls_WebApi.ApiLogIn(sID, sPassword, pLoginResult)
         pLoginResult.Member.smspwd = sPW
 
         Assert.Equal(iExpected, CallForm("BIZMESSENGER_LOGIN"))
@@ -98,6 +117,29 @@ Public Class ServerTests
         Assert.Equal("단골", pForm.cboADDRESS_BOOK.Text)
         Assert.Equal("홍길동 010-1234-5678", sName & " " & sPhone)
         Assert.Equal("동일한 주소록이 존재합니다.(그룹명 중복)", CallForm("BIZMESSENGER_SET_ADDRESSGROUP", "단골", "김철수|01098765432=="))
+    End Sub
+
+    ' A dialog closed without importing adds nothing, though the last import's table is still there.
+    <Fact>
+    Public Sub ImportDialogs_ClosedWithoutImport_AddNothing()
+        Dim pLastImport As New DataTable
+        pLastImport.Columns.Add("휴대폰")
+        pLastImport.Columns.Add("회원명")
+        pLastImport.Rows.Add("01012345678", "김약사")
+        sOpenFile = Path.Combine(Path.GetDirectoryName(GetType(ServerTests).Assembly.Location), "TestData", "members.xlsx")
+        dsDATASET = Nothing
+        Dim sPhone As String = ""
+
+        dsDATATABLE = pLastImport
+        CallForm("btnEXCEL_IMPORT_Click", Nothing, EventArgs.Empty)
+        Assert.NotNull(dsDATASET)
+        sprGetText(pForm.fpsCUST_LIST, 2, 1, sPhone)
+        Assert.Equal("1 ", pForm.fpsCUST_LIST.MaxRows & " " & sPhone)
+
+        dsDATATABLE = pLastImport
+        CallForm("BIZMESSENGER_GET_ADDRESSGROUP", "약사회")
+        sprGetText(pForm.fpsCUST_LIST, 2, 1, sPhone)
+        Assert.Equal("1 ", pForm.fpsCUST_LIST.MaxRows & " " & sPhone)
     End Sub
 
     <Fact>
