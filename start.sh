@@ -28,6 +28,10 @@ PY
 # LandeLia starts AlneNor by a path with a backslash, from which Mono can't tell its folder:
 # LD_LIBRARY_PATH lets it find libkernel32.so all the same.
 export PATH="$PWD/stubs/MsiExec:$PATH" MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/bin"
+# Korean fonts that measure as Windows' 굴림 and 돋움 do, and Mono's registry in bin/ with the Run key
+# that every Windows has, where settings' auto start puts LandeLia.
+export FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf" MONO_REGISTRY_PATH="$PWD/bin/registry"
+mkdir -p "$MONO_REGISTRY_PATH/LocalMachine/software/microsoft/windows/currentversion/run"
 mono bin/LandeLia.exe
 # After an update LandeLia hands over to AlneNor, which starts LandeLia again: wait for both.
 while pgrep -f "bin.(LandeLia|AlneNor)\.exe" >/dev/null; do sleep 1; done

@@ -1,7 +1,8 @@
 Imports System.Reflection
 Imports Xunit
 
-' LoginForm against the stand-in API, MainForm's placement, the input box and the image viewer.
+' LoginForm against the stand-in API, MainForm's placement, the settings' auto start, the input box
+' and the image viewer.
 ' A timer answers the dialogs as a person would, so nothing waits.
 <Collection("StandIn")>
 Public Class FormTests
@@ -10,8 +11,10 @@ Public Class FormTests
     Private bCANCEL As Boolean
     Private pIMAGE_SIZE As Size
     Private iTICKS As Integer
+    Private ReadOnly sREGISTRY As String
 
     Public Sub New(pFixture As StandInFixture)
+        sREGISTRY = IO.Path.Combine(pFixture.TempFolder, "registry")
         pBCnf = New BrowserConfig
         pLoginResult = Nothing
         pfSet_IniFile("COMMON", "AutoLogin", "NO", gs_IniFileName)
@@ -118,6 +121,25 @@ Public Class FormTests
         End Using
         pBCnf = New BrowserConfig
         Assert.Equal(New Point(200, 220), New Point(pBCnf.MainLocationX, pBCnf.MainLocationY))
+    End Sub
+
+    ' Mono's registry is moved into the temp folder with the Run key that every Windows has, as
+    ' start.sh does; auto start on puts LandeLia's path there, off takes it out. The key is named as
+    ' EDIT_AUTOSTART names it: Mono keeps one handle a spelling of the path.
+    <Fact>
+    Public Sub Settings_AutoStart_EditsRunKey()
+        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", sREGISTRY)
+        IO.Directory.CreateDirectory(IO.Path.Combine(sREGISTRY, "LocalMachine/software/microsoft/windows/currentversion/run"))
+        For Each bON As Boolean In {True, False}
+            Using pfmCONFIG As New frmConfig
+                pfmCONFIG.Show()
+                Application.DoEvents()
+                pfmCONFIG.chkAutoStart.Checked = bON
+                Answered(AddressOf pfmCONFIG.btnOK.PerformClick)
+            End Using
+            Assert.Equal(If(bON, Chr(34) & Application.ExecutablePath & Chr(34), Nothing),
+                         Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run").GetValue(Application.ProductName))
+        Next
     End Sub
 
     <Fact>

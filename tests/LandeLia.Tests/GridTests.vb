@@ -96,6 +96,18 @@ Public Class GridTests
         Assert.Equal("약국♥", pfmBIZ.txtBODY.Text)
     End Sub
 
+    ' Shown gives the messenger its designed height; the send button, the caller number and the
+    ' address book save lie inside it only with fonts that measure as 굴림 does (stubs/fonts).
+    <Fact>
+    Public Sub Messenger_ShowsSendControlsInsideWindow()
+        pfmBIZ.TmrLogIn.Interval = Integer.MaxValue   ' no login here
+        pfmBIZ.Show()
+        Application.DoEvents()
+        For Each pCONTROL As Control In {pfmBIZ.btnSMS_SEND, pfmBIZ.cboCALLER_NMBR, pfmBIZ.txtADDRESS_SAVE, pfmBIZ.btnADDRESS_SAVE}
+            Assert.InRange(pCONTROL.Bottom, 0, pfmBIZ.ClientSize.Height)
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         pfmBIZ.Dispose()
     End Sub
