@@ -104,7 +104,7 @@ Public Class GridTests
         pfmBIZ.Show()
         Application.DoEvents()
         For Each pCONTROL As Control In {pfmBIZ.btnSMS_SEND, pfmBIZ.cboCALLER_NMBR, pfmBIZ.txtADDRESS_SAVE, pfmBIZ.btnADDRESS_SAVE}
-            Assert.InRange(pCONTROL.Bottom, 0, pfmBIZ.ClientSize.Height)
+            Assert.InRange(pfmBIZ.PointToClient(pCONTROL.PointToScreen(New Point(0, pCONTROL.Height))).Y, 0, pfmBIZ.ClientSize.Height)
         Next
     End Sub
 
