@@ -4,7 +4,7 @@ Imports Xunit
 ' Excel import through the OleDb stand-in: ExcelFile_Import fills dsDATASET, then frmExcelImport's
 ' import button copies the first two columns into dsDATATABLE. Workbooks are in TestData.
 Public Class ExcelTests
-    Private Shared Function TestFile(ByVal sFILE_NAME As String) As String
+    Friend Shared Function TestFile(ByVal sFILE_NAME As String) As String
         Return Path.Combine(Path.GetDirectoryName(GetType(ExcelTests).Assembly.Location), "TestData", sFILE_NAME)
     End Function
 

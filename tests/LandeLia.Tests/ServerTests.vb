@@ -126,7 +126,7 @@ Public Class ServerTests
         pLastImport.Columns.Add("휴대폰")
         pLastImport.Columns.Add("회원명")
         pLastImport.Rows.Add("01012345678", "김약사")
-        sOpenFile = Path.Combine(Path.GetDirectoryName(GetType(ServerTests).Assembly.Location), "TestData", "members.xlsx")
+        sOpenFile = ExcelTests.TestFile("members.xlsx")
         dsDATASET = Nothing
         Dim sPhone As String = ""
 
