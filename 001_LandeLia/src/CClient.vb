@@ -70,7 +70,7 @@ EndFunc:
         Exit Sub
 
 ErrHandler:
-        Resume Next
+        Err.Raise(Err.Number, "DoSend", Err.Description)
     End Sub
 
     ''' <summary>
@@ -102,7 +102,7 @@ ErrHandler:
             Else
                 sValue = de.Value
             End If
-            GetParamByMethod = GetParamByMethod & "&" & de.Key & "=" & CStr(de.Value)
+            GetParamByMethod = GetParamByMethod & "&" & de.Key & "=" & Net.WebUtility.UrlEncode(sValue)
         Next
 
         If GetParamByMethod <> "" Then
@@ -116,7 +116,6 @@ ErrHandler:
         Dim Body As Xml.XmlElement
         Dim ParamsOut As Collections.Specialized.StringDictionary
 
-        On Error Resume Next
         xmlDoc.XmlResolver = Nothing
         xmlDoc.LoadXml(responseText)
         Body = xmlDoc.DocumentElement
@@ -134,7 +133,6 @@ ErrHandler:
         Dim val
         Dim i As Long
 
-        On Error Resume Next
         GetParamsOut = New Collections.Specialized.StringDictionary
 
         For i = 0 To Body.Attributes.Count - 1

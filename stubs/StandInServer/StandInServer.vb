@@ -66,11 +66,11 @@ Public Module StandInServer
         If sPath.StartsWith("/update/") AndAlso File.Exists(DataFile("update", Path.GetFileName(sPath))) Then
             bReply = File.ReadAllBytes(DataFile("update", Path.GetFileName(sPath)))
         ElseIf sPath = "/api/pm_prlogin.php" Then
-            bReply = Encoding.UTF8.GetBytes(ApiLogin(Form(sBody, True)))
+            bReply = Encoding.UTF8.GetBytes(ApiLogin(Form(sBody)))
         ElseIf sPath = "/api/pm_prsms_api.php" Then
-            bReply = Encoding.UTF8.GetBytes(ApiOrgs(Form(sBody, True)))
+            bReply = Encoding.UTF8.GetBytes(ApiOrgs(Form(sBody)))
         ElseIf sPath = "/biz" OrElse sPath = "/biz/" Then
-            bReply = Encoding.UTF8.GetBytes(BizAnswer(Form(sBody, False)).ToString)
+            bReply = Encoding.UTF8.GetBytes(BizAnswer(Form(sBody)).ToString)
         Else
             pContext.Response.StatusCode = 404
             Exit Sub
@@ -78,15 +78,14 @@ Public Module StandInServer
         pContext.Response.OutputStream.Write(bReply, 0, bReply.Length)
     End Sub
 
-    ' The form fields, names without regard to case. CClient sends its values unencoded, so the SMS
-    ' service takes them as they come; WebClient's are URL-decoded.
-    Private Function Form(sBody As String, bDecode As Boolean) As Dictionary(Of String, String)
+    ' The form fields, names without regard to case, URL-decoded.
+    Private Function Form(sBody As String) As Dictionary(Of String, String)
         Dim dictForm As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         Dim i As Integer
 
         For Each sPair As String In sBody.Split("&"c)
             i = sPair.IndexOf("="c)
-            If i > 0 Then dictForm(sPair.Substring(0, i)) = If(bDecode, Uri.UnescapeDataString(sPair.Substring(i + 1).Replace("+", " ")), sPair.Substring(i + 1))
+            If i > 0 Then dictForm(sPair.Substring(0, i)) = Uri.UnescapeDataString(sPair.Substring(i + 1).Replace("+", " "))
         Next
         Return dictForm
     End Function

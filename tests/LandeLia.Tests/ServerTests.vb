@@ -137,17 +137,47 @@ Public Class ServerTests
         Assert.Equal("1 ", pForm.fpsCUST_LIST.MaxRows & " " & sPhone)
 
         dsDATATABLE = pLastImport
-        CallForm("BIZMESSENGER_GET_ADDRESSGROUP", "약사회")
+        CallForm("BIZMESSENGER_GET_ADDRESSGROUP", "약사회 주소록")
         sprGetText(pForm.fpsCUST_LIST, 2, 1, sPhone)
         Assert.Equal("1 ", pForm.fpsCUST_LIST.MaxRows & " " & sPhone)
     End Sub
 
     <Fact>
     Public Sub SendMessage_Accepted_IsRecordedWithRecipientsAndCost()
-        Assert.Equal("SUCC", CallForm("BIZMESSENGER_SEND_MESSAGE", "홍길동|01012345678==김철수|01098765432==", "0212345678", "안녕하세요", "1", "", "SMS", ""))
+        Assert.Equal("SUCC", CallForm("BIZMESSENGER_SEND_MESSAGE", "홍길동|01012345678==김철수|01098765432==", "0212345678", "1+1=2 & 안녕", "1", "", "SMS", ""))
 
         Assert.Contains("to: 홍길동|01012345678, 김철수|01098765432", LastRecord("sent"))
         Assert.Contains("cost: 20 x 2 = 40", LastRecord("sent"))
+        Assert.EndsWith("text:" & vbLf & "1+1=2 & 안녕" & vbLf, LastRecord("sent"))
+    End Sub
+
+    <Fact>
+    Public Sub SendMessage_ServiceAway_ReportsFailure()
+        sBIZ_SERVER = "http://127.0.0.1:1/"   ' nothing listens on port 1
+        Try
+            Assert.Equal("전송실패", CallForm("BIZMESSENGER_SEND_MESSAGE", "홍길동|01012345678==", "0212345678", "안녕하세요", "1", "", "SMS", ""))
+        Finally
+            sBIZ_SERVER = pServer.BizUrl
+        End Try
+    End Sub
+
+    ' A reply with an ErrMsg, or one that is not XML, raises instead of passing as a result.
+    <Fact>
+    Public Sub ExecUpdate_ErrorReply_Raises()
+        Dim pClient As New CClient
+        pClient.Init(sBIZ_SERVER)
+        Assert.ThrowsAny(Of Exception)(Function() pClient.ExecUpdate("NoSuchCall", Nothing))
+        pClient.Init(pServer.UpdateUrl & "CheckVersion.txt")
+        Assert.ThrowsAny(Of Exception)(Function() pClient.ExecUpdate("SendMessage", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub AddressBooks_WithoutSmsService_ListPharmacistBook()
+        cls_WebApi.ApiLogIn("demo002", "2222", pLoginResult)
+
+        CallForm("BIZMESSENGER_GET_ADDRESSGROUP", "")
+
+        Assert.Equal({"", "약사회 주소록"}, pForm.cboADDRESS_BOOK.Items.Cast(Of KeyValuePair(Of String, String)).Select(Function(p) p.Value))
     End Sub
 
     <Fact>
