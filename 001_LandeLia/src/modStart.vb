@@ -42,6 +42,7 @@ Module modStart
 
             Dim reader As New StreamReader(httpResponse.GetResponseStream())
             Dim source As String = reader.ReadToEnd()
+            httpResponse.Close()
 
             Dim tmp As String = Mid(source, 2, 6)
 
@@ -73,7 +74,7 @@ Module modStart
     Private Sub prifGetVersion_ini()
         If frifIniCheckWR("VERSION", "CurrentVersion", "", "R", My.Application.Info.DirectoryPath + "\" + "CheckVersion.txt") = "0" Then
             frifIniCheckWR("VERSION", "CurrentVersion", "100000", "W", My.Application.Info.DirectoryPath + "\" + "CheckVersion.txt")
-            strLocalVersion = "1000000"
+            strLocalVersion = "100000"
         Else
             strLocalVersion = frifIniCheckWR("VERSION", "CurrentVersion", "", "R", My.Application.Info.DirectoryPath + "\" + "CheckVersion.txt")
         End If
@@ -144,7 +145,7 @@ Module modStart
 #Region "IniFile Function"
     Friend Function frifIniWR(ByVal sSetionValue As String, ByVal KeyValue As String, ByVal Profer As String, ByVal WRCode As String) As String
         Dim reVal As Integer
-        Dim strTemp As New StringBuilder(256)
+        Dim strTemp As New StringBuilder(1024)
         Dim spath As String
         On Error GoTo ErrorHandler
 
@@ -169,7 +170,7 @@ ErrorHandler:
     End Function
     Friend Function frifIniCheckWR(ByVal sSetionValue As String, ByVal KeyValue As String, ByVal Profer As String, ByVal WRCode As String, ByVal sPath As String) As String
         Dim reVal As Integer
-        Dim strTemp As New StringBuilder(256)
+        Dim strTemp As New StringBuilder(1024)
         On Error GoTo ErrorHandler
 
         If WRCode = "R" Then

@@ -5,7 +5,7 @@ Module modSetAPI
     ''修改Update.ini
     Friend Function frifIniWR(ByVal sSetionValue As String, ByVal KeyValue As String, ByVal Profer As String, ByVal WRCode As String) As String
         Dim liTmep As Integer, lspath As String
-        Dim spTemp As New StringBuilder(256)
+        Dim spTemp As New StringBuilder(1024)
         On Error GoTo TryErr
         lspath = My.Application.Info.DirectoryPath & "\Update.ini"
         If WRCode = "R" Then
@@ -33,7 +33,7 @@ TryErr:
     ''修改指定的ini文件.
     Friend Function frifIniCheckWR(ByVal sSetionValue As String, ByVal KeyValue As String, ByVal Profer As String, ByVal WRCode As String, ByVal sPath As String) As String
         Dim liTmep As Integer
-        Dim spTemp As New StringBuilder(256)
+        Dim spTemp As New StringBuilder(1024)
         On Error GoTo TryErr
         If WRCode = "R" Then
             liTmep = clsAPI.GetPrivateProfileString(sSetionValue, KeyValue, "", spTemp, 1024, sPath)

@@ -36,12 +36,18 @@ Public Class StartTests
         End Try
     End Sub
 
-    ' frifIniCheckWR reads "0" for a missing key, and keys are found without regard to case.
+    ' frifIniCheckWR reads "0" for a missing key, keys are found without regard to case, and a value
+    ' of over 255 characters reads back whole, in Update.ini too.
     <Fact>
     Public Sub IniReadsMissingKeyAsZero()
         Dim sPath As String = Path.Combine(pServer.TempFolder, "Check.txt")
+        Dim sLong As String = pServer.UpdateUrl & New String("a"c, 300) & "/"
         Assert.Equal("0", frifIniCheckWR("VERSION", "CurrentVersion", "", "R", sPath))
         frifIniCheckWR("VERSION", "CurrentVersion", "100200", "W", sPath)
         Assert.Equal("100200", frifIniCheckWR("version", "currentversion", "", "R", sPath))
+        frifIniCheckWR("VERSION", "Note", sLong, "W", sPath)
+        Assert.Equal(sLong, frifIniCheckWR("VERSION", "Note", "", "R", sPath))
+        frifIniWR("DB", "UpdatePath", sLong, "W")
+        Assert.Equal(sLong, frifIniWR("DB", "UpdatePath", "", "R"))
     End Sub
 End Class

@@ -41,7 +41,8 @@ Public Class UpdaterTests
     Public Sub NewerVersionReplacesLandeLiaAndIsRecorded()
         Dim sServed As String = Path.Combine(pServer.DataFolder, "update", "LandeLia.exe")
         File.Copy(Path.Combine(Path.GetDirectoryName(GetType(UpdaterTests).Assembly.Location), "MsiExecStandIn.exe"), sServed, True)
-        Assert.True(RunAlneNor(pServer.UpdateUrl, "MsiExec.log"))
+        ' An UpdatePath of over 255 characters: the stand-in serves its files under any folder of /update/.
+        Assert.True(RunAlneNor(pServer.UpdateUrl & New String("a"c, 300) & "/", "MsiExec.log"))
         Assert.Equal(File.ReadAllBytes(sServed), File.ReadAllBytes(Path.Combine(sDir, "LandeLia.exe")))
         Assert.Contains("CurrentVersion=100000", File.ReadAllText(Path.Combine(sDir, "CheckVersion.txt")))
     End Sub
