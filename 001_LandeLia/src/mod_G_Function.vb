@@ -11,7 +11,7 @@ Module mod_G_Function
 
     Public Function Get_ShareRate(ByVal vTotal As Double, ByVal vOwn As Double) As Double
         Try
-            Get_ShareRate = vOwn / vTotal * 100
+            Get_ShareRate = IIf(vTotal = 0, 0, vOwn / vTotal * 100)
         Catch ex As Exception
             Get_ShareRate = 0
         End Try
@@ -22,8 +22,9 @@ Module mod_G_Function
             Dim regKey As RegistryKey
 
             sSubKey = "Software\Microsoft\Internet Explorer\Main"
-            regKey = Registry.CurrentUser.OpenSubKey(sSubKey, True)
+            regKey = Registry.CurrentUser.OpenSubKey(sSubKey, False)
             Get_IEStartPage = CType(regKey.GetValue("Start Page"), String)
+            regKey.Close()
 
             If Get_IEStartPage = "about:Tabs" Then
                 Get_IEStartPage = pUrl
@@ -49,7 +50,7 @@ Module mod_G_Function
     End Sub
     Public Sub REGSVR_DLL(ByVal sDLL_FILE As String)
         Try
-            Process.Start(Environment.ExpandEnvironmentVariables("%windir%\system32") & "\regsvr32", "/s " & sDLL_FILE)
+            Process.Start(Environment.ExpandEnvironmentVariables("%windir%\system32") & "\regsvr32", "/s " & Chr(34) & sDLL_FILE & Chr(34))
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " REGSVR_DLL 실행중 에러: [" & ex.Message & "]" & vbCrLf)
         End Try
@@ -63,6 +64,8 @@ Module mod_G_Function
                 pfmIMAGE.picImageViewer.Image = New Drawing.Bitmap(sIMAGE_FILE)
             End If
             pfmIMAGE.ShowDialog()
+            pfmIMAGE.picImageViewer.Image.Dispose()
+            pfmIMAGE.Dispose()
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " IMAGE_VIEWER 실행중 에러: [" & ex.Message & "]" & vbCrLf)
         End Try
@@ -140,7 +143,7 @@ Module mod_G_Function
     End Function
     Public Function HP_FILTERING(ByVal sHPNMBR As String) As String
         Try
-            Select Case sHPNMBR.Substring(0, 3)
+            Select Case Left(sHPNMBR, 3)
                 Case "010", "011", "016", "017", "018", "019"
                     Select Case Len(sHPNMBR)
                         Case 10, 11
@@ -157,12 +160,12 @@ Module mod_G_Function
         End Try
     End Function
     Public Sub HanOn(ByVal Src As Object)
-        Dim IME As Long
+        Dim IME As IntPtr
         IME = ImmGetContext(Src.hWnd)
         ImmSetConversionStatus(IME, 1, 0)
     End Sub
     Public Sub EngOn(ByVal Src As Object)
-        Dim IME As Long
+        Dim IME As IntPtr
         IME = ImmGetContext(Src.hWnd)
         ImmSetConversionStatus(IME, 0, 0)
     End Sub
@@ -334,6 +337,7 @@ Module mod_G_Function
                 .BlockMode = False
                 .ReDraw = True
             End With
+            Return True
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " sprSetAllChek 실행중 에러: [" & ex.Message & "]" & vbCrLf)
             Return False
@@ -356,6 +360,7 @@ Module mod_G_Function
                 .Row = iROW
                 .Value = IIf(bVALUE = True, "1", "0")
             End With
+            Return True
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " sprSetChek 실행중 에러: [" & ex.Message & "]" & vbCrLf)
             Return False
@@ -446,6 +451,7 @@ Module mod_G_Function
     Public Function dgvGetText(ByVal DataGridView As DataGridView, ByVal iCOL As Integer, ByVal iROW As Integer, ByRef sDATA As String) As Boolean
         Try
             sDATA = Trim(CStr(DataGridView.Rows(iROW).Cells(iCOL).Value))
+            Return True
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " dgvGetText 실행중 에러: [" & ex.Message & "]" & vbCrLf)
         End Try
@@ -453,6 +459,7 @@ Module mod_G_Function
     Public Function dgvSetText(ByVal DataGridView As DataGridView, ByVal iCOL As Integer, ByVal iROW As Integer, ByVal sDATA As String) As Boolean
         Try
             DataGridView.Rows(iROW).Cells(iCOL).Value = sDATA
+            Return True
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " dgvSetText 실행중 에러: [" & ex.Message & "]" & vbCrLf)
         End Try
@@ -469,7 +476,7 @@ Module mod_G_Function
                 .ShowDialog()
                 sFILE_NAME = .FileName.ToString
                 If sFILE_NAME = String.Empty Then Exit Function
-                Return ExcelFile_Import(sFILE_NAME, IIf(UCase(Right(sFILE_NAME, 4)) = "XLSX", "2007", "2003"))
+                Return ExcelFile_Import(sFILE_NAME, IIf(UCase(Right(sFILE_NAME, 4)) = ".XLS", "2003", "2007"))
             End With
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " ExcelFile_Search 실행중 에러: [" & ex.Message & "]" & vbCrLf)
@@ -503,6 +510,7 @@ Module mod_G_Function
             Return True
         Catch ex As Exception
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " ExcelFile_Import 실행중 에러: [" & ex.Message & "]" & vbCrLf)
+            If Not IsNothing(pCONNECT) Then pCONNECT.Close()
             Return False
         End Try
     End Function
@@ -721,6 +729,7 @@ Module mod_G_Function
         Catch ex As Exception
             FTP_UPLOADFILE = False
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " FTP_UPLOADFILE 실행중 에러: [" & ex.Message & "]" & vbCrLf)
+            pFileStream.Close()
         End Try
     End Function
 End Module

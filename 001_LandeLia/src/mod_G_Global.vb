@@ -61,8 +61,8 @@ Module mod_G_Global
 
 #Region "_ 한글버젼 _"
     '//한글버젼선언
-    Public Declare Function ImmGetContext Lib "Imm32.dll" (ByVal hwnd As Long) As Long
-    Public Declare Function ImmSetConversionStatus Lib "Imm32.dll" (ByVal hIMC As Long, ByVal dW1 As Long, ByVal dW2 As Long) As Long
+    Public Declare Function ImmGetContext Lib "Imm32.dll" (ByVal hwnd As IntPtr) As IntPtr
+    Public Declare Function ImmSetConversionStatus Lib "Imm32.dll" (ByVal hIMC As IntPtr, ByVal dW1 As Integer, ByVal dW2 As Integer) As Integer
 #End Region
 
 
