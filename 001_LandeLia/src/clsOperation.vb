@@ -57,7 +57,6 @@ Public Class clsOperation
 
         Catch exp As Exception
             ErrorLog.Error_Log(exp.Message, exp.StackTrace, "Control_Reset")
-            ErrorLog.Error_Log(exp.Message, exp.StackTrace, "Control_Reset")
         End Try
     End Sub
 

@@ -134,6 +134,7 @@ Partial Public Class frmBizMessenger
                 frmOBJEXCEL.gvEXCEL.DataSource = dsDATASET.Tables(0)
                 dsDATATABLE = Nothing
                 frmOBJEXCEL.ShowDialog(Me)
+                frmOBJEXCEL.Dispose()
 
                 If Not IsNothing(dsDATATABLE) Then
                     For iROW = 0 To dsDATATABLE.Rows.Count - 1
@@ -186,7 +187,7 @@ Partial Public Class frmBizMessenger
         If pLoginResult.Member.smsid = String.Empty And pLoginResult.Member.smspwd = String.Empty Then
             MsgBox("팜메신저 문자서비스에 가입되지 않았습니다. 회원가입 후 사용해주세요.", MsgBoxStyle.Information, "팜메신저")
         Else
-            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd & "&ShowPage=1&PageGubn=H0111&Certify=Yes"
+            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd) & "&ShowPage=1&PageGubn=H0111&Certify=Yes"
             WEBBROWSER_SHOW(sSERVER_URL, False)
         End If
     End Sub
@@ -211,7 +212,7 @@ Partial Public Class frmBizMessenger
         If pLoginResult.Member.smsid = String.Empty And pLoginResult.Member.smspwd = String.Empty Then
             MsgBox("팜메신저 문자서비스에 가입되지 않았습니다. 회원가입 후 사용해주세요.", MsgBoxStyle.Information, "팜메신저")
         Else
-            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd & "&ShowPage=1&PageGubn=A0401&Certify=Yes"
+            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd) & "&ShowPage=1&PageGubn=A0401&Certify=Yes"
             WEBBROWSER_SHOW(sSERVER_URL, False)
         End If
     End Sub
@@ -236,7 +237,7 @@ Partial Public Class frmBizMessenger
         If pLoginResult.Member.smsid = String.Empty And pLoginResult.Member.smspwd = String.Empty Then
             MsgBox("팜메신저 문자서비스에 가입되지 않았습니다. 회원가입 후 사용해주세요.", MsgBoxStyle.Information, "팜메신저")
         Else
-            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd & "&ShowPage=1&PageGubn=E0101&Certify=Yes"
+            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd) & "&ShowPage=1&PageGubn=E0101&Certify=Yes"
             WEBBROWSER_SHOW(sSERVER_URL, False)
         End If
     End Sub
@@ -261,7 +262,7 @@ Partial Public Class frmBizMessenger
         If pLoginResult.Member.smsid = String.Empty And pLoginResult.Member.smspwd = String.Empty Then
             MsgBox("팜메신저 문자서비스에 가입되지 않았습니다. 회원가입 후 사용해주세요.", MsgBoxStyle.Information, "팜메신저")
         Else
-            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd & "&ShowPage=1&PageGubn=A0201&Certify=Yes"
+            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd) & "&ShowPage=1&PageGubn=A0201&Certify=Yes"
             WEBBROWSER_SHOW(sSERVER_URL, False)
         End If
     End Sub
@@ -309,7 +310,7 @@ Partial Public Class frmBizMessenger
         If pLoginResult.Member.smsid = String.Empty And pLoginResult.Member.smspwd = String.Empty Then
             MsgBox("팜메신저 문자서비스에 가입되지 않았습니다. 회원가입 후 사용해주세요.", MsgBoxStyle.Information, "팜메신저")
         Else
-            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd & "&ShowPage=1&PageGubn=D0101&Certify=Yes"
+            Dim sSERVER_URL As String = "http://Link.bizmunja.co.kr/WebConnect.aspx?LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd) & "&ShowPage=1&PageGubn=D0101&Certify=Yes"
             WEBBROWSER_SHOW(sSERVER_URL, False)
         End If
     End Sub

@@ -497,6 +497,9 @@ Partial Public Class frmBizMessenger
             If pLoginResult.Member.smsid = String.Empty And pLoginResult.Member.smspwd = String.Empty Then
                 dictGROUP.Add("", "")
                 dictGROUP.Add("PharmacistAddressBook", "약사회 주소록")
+                cboADDRESS_BOOK.DataSource = New BindingSource(dictGROUP, Nothing)
+                cboADDRESS_BOOK.DisplayMember = "Value"
+                cboADDRESS_BOOK.ValueMember = "Key"
                 Exit Sub
             End If
 
@@ -536,9 +539,8 @@ Partial Public Class frmBizMessenger
                 fpsCUST_LIST.MaxRows = 0
                 fpsCUST_LIST.MaxRows = fpsCUST_LIST.MaxRows + 1
             Else
-                ' FindString matches the display text by prefix, so the first book whose name
-                ' starts with sADDRESSGROUP is chosen.
-                cboADDRESS_BOOK.SelectedIndex = cboADDRESS_BOOK.FindString(sADDRESSGROUP)
+                ' FindStringExact matches the whole display text, so the book named sADDRESSGROUP is chosen.
+                cboADDRESS_BOOK.SelectedIndex = cboADDRESS_BOOK.FindStringExact(sADDRESSGROUP)
                 BIZMESSENGER_GET_ADDRESSGROUPLIST()
             End If
 
@@ -577,6 +579,7 @@ Partial Public Class frmBizMessenger
                 frmList.TopMost = TopMost
                 dsDATATABLE = Nothing
                 frmList.ShowDialog(Me)
+                frmList.Dispose()
 
                 ' The table is read only after the dialog closes.
                 If Not IsNothing(dsDATATABLE) Then

@@ -189,15 +189,15 @@ Partial Public Class frmBizMessenger
                 Call WEB_NAVIGATE(sURL, wbSMSBOX)
 
                 If btnLMS.Tag.ToString = "1" Then
-                    sURL = "http://link.bizmunja.co.kr/WebConnect.aspx?ShowPage=1&PageGubn=C0202&LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd
+                    sURL = "http://link.bizmunja.co.kr/WebConnect.aspx?ShowPage=1&PageGubn=C0202&LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd)
                     Call WEB_NAVIGATE(sURL, wbSMSBOX)
 
                 ElseIf btnMMS.Tag.ToString = "1" Then
-                    sURL = "http://link.bizmunja.co.kr/WebConnect.aspx?ShowPage=1&PageGubn=C0502&LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd
+                    sURL = "http://link.bizmunja.co.kr/WebConnect.aspx?ShowPage=1&PageGubn=C0502&LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd)
                     Call WEB_NAVIGATE(sURL, wbSMSBOX)
 
                 Else
-                    sURL = "http://link.bizmunja.co.kr/WebConnect.aspx?ShowPage=1&PageGubn=B0302&LogInId=" & pLoginResult.Member.smsid & "&LogInPassword=" & pLoginResult.Member.smspwd
+                    sURL = "http://link.bizmunja.co.kr/WebConnect.aspx?ShowPage=1&PageGubn=B0302&LogInId=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smsid) & "&LogInPassword=" & Net.WebUtility.UrlEncode(pLoginResult.Member.smspwd)
                     Call WEB_NAVIGATE(sURL, wbSMSBOX)
 
                 End If

@@ -300,7 +300,7 @@ Partial Public Class frmBizMessenger
 
                         ' The year must be four characters and at least 1900. Otherwise it becomes
                         ' the current year.
-                        If Len(Trim(TxtSEND_YEAR.Text)) = 4 And Convert.ToInt32(Trim(TxtSEND_YEAR.Text)) >= 1900 Then
+                        If Len(Trim(TxtSEND_YEAR.Text)) = 4 AndAlso Convert.ToInt32(Trim(TxtSEND_YEAR.Text)) >= 1900 Then
 
                             If Not IsDate(Trim(TxtSEND_YEAR.Text) & "-01-01") Then
 
@@ -499,12 +499,16 @@ Partial Public Class frmBizMessenger
 
     Private Sub BtnSEND_YEAR_ADD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSEND_YEAR_ADD.Click
 
-        ' Stepping the year up is not checked against the chosen month and day.
-        TxtSEND_YEAR.Text = (Convert.ToInt32(TxtSEND_YEAR.Text) + 1).ToString("0000")
+        ' As for stepping down, the step is taken only if the resulting date exists.
+        If IsDate((Convert.ToInt32(TxtSEND_YEAR.Text) + 1).ToString("0000") & "-" & Trim(TxtSEND_MONTH.Text) & "-" & Trim(TxtSEND_DAY.Text)) Then
 
-        Call CALENDAR_SEARCH(fpsSEND_DATE, Trim(TxtSEND_YEAR.Text), Trim(TxtSEND_MONTH.Text), Trim(TxtSEND_DAY.Text))
+            TxtSEND_YEAR.Text = (Convert.ToInt32(TxtSEND_YEAR.Text) + 1).ToString("0000")
 
-        Call SET_SENDDATETIME()
+            Call CALENDAR_SEARCH(fpsSEND_DATE, Trim(TxtSEND_YEAR.Text), Trim(TxtSEND_MONTH.Text), Trim(TxtSEND_DAY.Text))
+
+            Call SET_SENDDATETIME()
+
+        End If
 
     End Sub
 

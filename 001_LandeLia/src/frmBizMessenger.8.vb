@@ -83,9 +83,9 @@ Partial Public Class frmBizMessenger
                         picMMS_IMAGE.Image = My.Resources.ResVelneNor.img_photo
                         btnMMS_IMAGE.Visible = False
                     Else
-                        ' Storing the path routes the next click to the viewer.
+                        ' The path is stored once the picture has loaded: it routes the next click to the viewer.
+                        picMMS_IMAGE.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sFilePath)))
                         picMMS_IMAGE.Tag = sFilePath
-                        picMMS_IMAGE.Image = New Bitmap(sFilePath)
                         btnMMS_IMAGE.Visible = True
                     End If
                 Else

@@ -87,8 +87,7 @@ Module mod_G_File
             Else
                 sIniFile = IniFile
             End If
-            WritePrivateProfileString(Section, Key, SetValue, sIniFile)
-            pfSet_IniFile = "0"
+            pfSet_IniFile = IIf(WritePrivateProfileString(Section, Key, SetValue, sIniFile) = 0, "-1", "0")
         Catch ex As Exception
             psLogFile_Write(Date.Now.ToString("HH:mm:ss") & " [pfSet_IniFile] " & ex.Message & vbCrLf)
             pfSet_IniFile = "-1"
