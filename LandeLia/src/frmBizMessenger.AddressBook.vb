@@ -200,9 +200,9 @@ Partial Public Class frmBizMessenger
     End Sub
 
     Private Sub fpsCUST_LIST_KeyDownEvent(sender As Object, e As AxFPSpreadADO._DSpreadEvents_KeyDownEvent) Handles fpsCUST_LIST.KeyDownEvent
-        ' Shift mask 2 is Ctrl and key code 86 is V, so this takes over Ctrl+V. Clearing keyCode
-        ' stops the grid's own paste so rows are filled only by the code below.
-        If e.shift = 2 And e.keyCode = 86 Then
+        ' Shift mask 2 is Ctrl, so this takes over Ctrl+V. Clearing keyCode stops the grid's own
+        ' paste so rows are filled only by the code below.
+        If e.shift = 2 And e.keyCode = Keys.V Then
             e.keyCode = 0
             Dim index As Integer = 0
             Dim j As Integer = 0

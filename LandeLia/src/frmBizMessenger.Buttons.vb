@@ -40,7 +40,7 @@ Partial Public Class frmBizMessenger
         txtSEND_DATE.Text = DateTime.Now.ToString("yyyy-MM-dd")
         txtSEND_TIME.Text = DateTime.Now.ToString("tt HH:mm")
 
-        iTEXT_BOX = 0
+        iTEXT_BOX = et_BizTextBox.BM_NONE
         bBODY_FOCUS = True
         txtBODY.Text = "전송할 메시지를 " & vbCrLf & "작성해 주세요."
 

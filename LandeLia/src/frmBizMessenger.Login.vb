@@ -92,11 +92,11 @@ Partial Public Class frmBizMessenger
 
     Private Sub btnCUST_NAME_Click(sender As System.Object, e As System.EventArgs) Handles btnCUST_NAME.Click
         Select Case iTEXT_BOX
-            Case 1
+            Case et_BizTextBox.BM_BODY
                 Call SCharacter_Add("{####}", txtBODY)
-            Case 2
+            Case et_BizTextBox.BM_ADVERTISEMENT
                 Call SCharacter_Add("{####}", txtADVERTISEMENT)
-            Case 3
+            Case et_BizTextBox.BM_OPT_OUT
                 Call SCharacter_Add("{####}", txtOPT_OUT)
         End Select
     End Sub
@@ -251,7 +251,7 @@ Partial Public Class frmBizMessenger
 
     Private Sub btnSMS_Click(sender As System.Object, e As System.EventArgs) Handles btnSMS.Click
         If btnSMS.Tag.ToString = "0" Then
-            Call BizSMS_CHANGE(0)
+            Call BizSMS_CHANGE(et_BizSMSType.etSMS)
         End If
     End Sub
 
@@ -269,7 +269,7 @@ Partial Public Class frmBizMessenger
 
     Private Sub btnLMS_Click(sender As System.Object, e As System.EventArgs) Handles btnLMS.Click
         If btnLMS.Tag.ToString = "0" Then
-            Call BizSMS_CHANGE(1)
+            Call BizSMS_CHANGE(et_BizSMSType.etLMS)
         End If
     End Sub
 
@@ -287,7 +287,7 @@ Partial Public Class frmBizMessenger
 
     Private Sub btnMMS_Click(sender As System.Object, e As System.EventArgs) Handles btnMMS.Click
         If btnMMS.Tag.ToString = "0" Then
-            Call BizSMS_CHANGE(2)
+            Call BizSMS_CHANGE(et_BizSMSType.etMMS)
         End If
     End Sub
 

@@ -316,9 +316,9 @@ Partial Public Class frmBizMessenger
                 Case "SMS"
                     ' "SMS" switches to SMS mode, and any other type switches to LMS mode.
                     ' BizSMS_CHANGE is called only if that mode is not already active.
-                    If btnSMS.Tag.ToString = "0" Then BizSMS_CHANGE(0)
+                    If btnSMS.Tag.ToString = "0" Then BizSMS_CHANGE(et_BizSMSType.etSMS)
                 Case Else
-                    If btnLMS.Tag.ToString = "0" Then BizSMS_CHANGE(1)
+                    If btnLMS.Tag.ToString = "0" Then BizSMS_CHANGE(et_BizSMSType.etLMS)
             End Select
             ' The "&abc" replacement runs before URL decoding. Only a literal "&abc" in the
             ' incoming text becomes an apostrophe, and a "%26abc" decodes to "&abc" and stays that
@@ -346,7 +346,7 @@ Partial Public Class frmBizMessenger
                 Case "SMMS"     '시판사진
                     ' "SMMS" and "PMMS" are handled identically. Any other type loads text only,
                     ' in LMS mode.
-                    If btnMMS.Tag.ToString = "0" Then BizSMS_CHANGE(2)
+                    If btnMMS.Tag.ToString = "0" Then BizSMS_CHANGE(et_BizSMSType.etMMS)
                     ' Tag is set before the download. If the download throws, Tag keeps the new
                     ' URL while the picture and body text stay unchanged.
                     picMMS_IMAGE.Tag = sSERVER_FOLDER & sIMAGE_FILE
@@ -355,12 +355,12 @@ Partial Public Class frmBizMessenger
                     picMMS_IMAGE.Image = New System.Drawing.Bitmap(New MemoryStream(New System.Net.WebClient().DownloadData(sSERVER_FOLDER & sIMAGE_FILE)))
                     btnMMS_IMAGE.Visible = True
                 Case "PMMS"
-                    If btnMMS.Tag.ToString = "0" Then BizSMS_CHANGE(2)
+                    If btnMMS.Tag.ToString = "0" Then BizSMS_CHANGE(et_BizSMSType.etMMS)
                     picMMS_IMAGE.Tag = sSERVER_FOLDER & sIMAGE_FILE
                     picMMS_IMAGE.Image = New System.Drawing.Bitmap(New MemoryStream(New System.Net.WebClient().DownloadData(sSERVER_FOLDER & sIMAGE_FILE)))
                     btnMMS_IMAGE.Visible = True
                 Case Else
-                    If btnLMS.Tag.ToString = "0" Then BizSMS_CHANGE(1)
+                    If btnLMS.Tag.ToString = "0" Then BizSMS_CHANGE(et_BizSMSType.etLMS)
             End Select
             txtBODY.Text = HttpUtility.UrlDecode(sMESSAGE.Replace("&abc", "'"))
             bBODY_FOCUS = False
@@ -433,11 +433,11 @@ Partial Public Class frmBizMessenger
         lACT_ROW = fpsCODES.ActiveRow
         Call sprGetText(fpsCODES, lACT_COL, lACT_ROW, VALUE)
         Select Case iTEXT_BOX
-            Case 1
+            Case et_BizTextBox.BM_BODY
                 Call SCharacter_Add(VALUE.ToString, txtBODY)
-            Case 2
+            Case et_BizTextBox.BM_ADVERTISEMENT
                 Call SCharacter_Add(VALUE.ToString, txtADVERTISEMENT)
-            Case 3
+            Case et_BizTextBox.BM_OPT_OUT
                 Call SCharacter_Add(VALUE.ToString, txtOPT_OUT)
         End Select
     End Sub
@@ -455,11 +455,11 @@ Partial Public Class frmBizMessenger
         lACT_ROW = fpsIMOKONTI.ActiveRow
         Call sprGetText(fpsIMOKONTI, lACT_COL, lACT_ROW, VALUE)
         Select Case iTEXT_BOX
-            Case 1
+            Case et_BizTextBox.BM_BODY
                 Call SCharacter_Add(VALUE.ToString, txtBODY)
-            Case 2
+            Case et_BizTextBox.BM_ADVERTISEMENT
                 Call SCharacter_Add(VALUE.ToString, txtADVERTISEMENT)
-            Case 3
+            Case et_BizTextBox.BM_OPT_OUT
                 Call SCharacter_Add(VALUE.ToString, txtOPT_OUT)
         End Select
     End Sub

@@ -30,7 +30,7 @@ Partial Public Class frmBizMessenger
     ''' </summary>
     Private bSET_ADDRESSGROUPLIST As Boolean
     Private bBODY_FOCUS As Boolean = False
-    Private iTEXT_BOX As Integer = 0
+    Private iTEXT_BOX As Integer = et_BizTextBox.BM_NONE
     Private sFOCUS_TEXTBOX As String = String.Empty
 
     ''' <summary>

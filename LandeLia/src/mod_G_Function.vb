@@ -162,12 +162,12 @@ Module mod_G_Function
     Public Sub HanOn(ByVal Src As Object)
         Dim IME As IntPtr
         IME = ImmGetContext(Src.hWnd)
-        ImmSetConversionStatus(IME, 1, 0)
+        ImmSetConversionStatus(IME, IME_CMODE_HANGEUL, IME_SMODE_NONE)
     End Sub
     Public Sub EngOn(ByVal Src As Object)
         Dim IME As IntPtr
         IME = ImmGetContext(Src.hWnd)
-        ImmSetConversionStatus(IME, 0, 0)
+        ImmSetConversionStatus(IME, IME_CMODE_ALPHANUMERIC, IME_SMODE_NONE)
     End Sub
     Public Function ERRORChar_Convert(ByVal sWORDS As String, ByVal bPHON_NMBR As Boolean, Optional ByVal sDEFALUT As String = "") As String
         ERRORChar_Convert = sWORDS
