@@ -102,7 +102,7 @@ Partial Public Class frmBizMessenger
     End Sub
 
     Private Sub fpsCUST_LIST_ButtonClicked(sender As Object, e As _DSpreadEvents_ButtonClickedEvent) Handles fpsCUST_LIST.ButtonClicked
-        Dim F_Spd As AxfpSpread = DirectCast(sender, Object)
+        Dim F_Spd As AxfpSpread = DirectCast(sender, AxfpSpread)
 
         Select Case e.col
             Case 1
@@ -127,7 +127,7 @@ Partial Public Class frmBizMessenger
     End Sub
 
     Private Sub fpsCUST_LIST_LeaveCell(sender As Object, e As _DSpreadEvents_LeaveCellEvent) Handles fpsCUST_LIST.LeaveCell
-        Dim F_Spd As AxfpSpread = DirectCast(sender, Object)
+        Dim F_Spd As AxfpSpread = DirectCast(sender, AxfpSpread)
 
         Dim sHPNO As String = String.Empty
 
@@ -146,7 +146,7 @@ Partial Public Class frmBizMessenger
     End Sub
 
     Private Sub fpsCUST_LIST_KeyPressEvent(sender As Object, e As _DSpreadEvents_KeyPressEvent) Handles fpsCUST_LIST.KeyPressEvent
-        Dim F_Spd As AxfpSpread = DirectCast(sender, Object)
+        Dim F_Spd As AxfpSpread = DirectCast(sender, AxfpSpread)
 
         Dim sHPNO As String = String.Empty
         Dim sCUST_NAME As String = String.Empty
@@ -209,7 +209,7 @@ Partial Public Class frmBizMessenger
             Dim sClip As String = String.Empty
             Dim sSplit As String()
             Dim sRow As String()
-            Dim F_Spd As AxfpSpread = DirectCast(sender, Object)
+            Dim F_Spd As AxfpSpread = DirectCast(sender, AxfpSpread)
 
 
             Try

@@ -285,18 +285,18 @@ Partial Public Class frmBizMessenger
 
     Private Sub rbtDIRECT_SEND_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtDIRECT_SEND.CheckedChanged
         txtSEND_DATE.Enabled = False
-        txtSEND_DATE.ForeColor = Color.FromArgb(CType(17, Byte), CType(151, Byte), CType(81, Byte))
+        txtSEND_DATE.ForeColor = Color.FromArgb(17, 151, 81)
         txtSEND_TIME.Enabled = False
-        txtSEND_TIME.ForeColor = Color.FromArgb(CType(17, Byte), CType(151, Byte), CType(81, Byte))
+        txtSEND_TIME.ForeColor = Color.FromArgb(17, 151, 81)
 
         If pnlCALENDAR.Visible Then RESERVEDATETIME_SELECT(Date.Now)
     End Sub
 
     Private Sub rbtRESERVE_SEND_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtRESERVE_SEND.CheckedChanged
         txtSEND_DATE.Enabled = True
-        txtSEND_DATE.ForeColor = Color.FromArgb(CType(5, Byte), CType(47, Byte), CType(24, Byte))
+        txtSEND_DATE.ForeColor = Color.FromArgb(5, 47, 24)
         txtSEND_TIME.Enabled = True
-        txtSEND_TIME.ForeColor = Color.FromArgb(CType(5, Byte), CType(47, Byte), CType(24, Byte))
+        txtSEND_TIME.ForeColor = Color.FromArgb(5, 47, 24)
 
         txtSEND_DATE.Text = DateTime.Now.ToString("yyyy-MM-dd")
         txtSEND_TIME.Text = DateTime.Now.ToString("tt HH:mm")
@@ -332,40 +332,36 @@ Partial Public Class frmBizMessenger
     End Sub
 
     Private Sub chkADVERTISEMENT_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkADVERTISEMENT.CheckedChanged
-        Dim chkADVERTISEMENT As CheckBox = CType(sender, CheckBox)
-
         CHECK_ADVERTISEMENT(chkADVERTISEMENT.Checked)
     End Sub
 
     Private Sub chkOPT_OUT_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOPT_OUT.CheckedChanged
-        Dim chkOPT_OUT As CheckBox = CType(sender, CheckBox)
-
         CHECK_ADVERTISEMENT(chkOPT_OUT.Checked)
     End Sub
 
     Private Sub CHECK_ADVERTISEMENT(ByVal bCHECKED As Boolean)
         If bCHECKED Then
             chkADVERTISEMENT.Checked = True
-            chkADVERTISEMENT.ForeColor = Color.FromArgb(CType(61, Byte), CType(61, Byte), CType(61, Byte))
-            txtADVERTISEMENT.ForeColor = Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(25, Byte))
+            chkADVERTISEMENT.ForeColor = Color.FromArgb(61, 61, 61)
+            txtADVERTISEMENT.ForeColor = Color.FromArgb(25, 25, 25)
 
             pfSet_IniFile("BIZMESSENGER", "ADVERTISEMENT_USE", "YES", gs_IniFileName)
 
             chkOPT_OUT.Checked = True
-            chkOPT_OUT.ForeColor = Color.FromArgb(CType(61, Byte), CType(61, Byte), CType(61, Byte))
-            txtOPT_OUT.ForeColor = Color.FromArgb(CType(25, Byte), CType(25, Byte), CType(25, Byte))
+            chkOPT_OUT.ForeColor = Color.FromArgb(61, 61, 61)
+            txtOPT_OUT.ForeColor = Color.FromArgb(25, 25, 25)
 
             pfSet_IniFile("BIZMESSENGER", "OPT_OUT_USE", "YES", gs_IniFileName)
         Else
             chkADVERTISEMENT.Checked = False
-            chkADVERTISEMENT.ForeColor = Color.FromArgb(CType(119, Byte), CType(119, Byte), CType(119, Byte))
-            txtADVERTISEMENT.ForeColor = Color.FromArgb(CType(240, Byte), CType(240, Byte), CType(240, Byte))
+            chkADVERTISEMENT.ForeColor = Color.FromArgb(119, 119, 119)
+            txtADVERTISEMENT.ForeColor = Color.FromArgb(240, 240, 240)
 
             pfSet_IniFile("BIZMESSENGER", "ADVERTISEMENT_USE", "NO", gs_IniFileName)
 
             chkOPT_OUT.Checked = False
-            chkOPT_OUT.ForeColor = Color.FromArgb(CType(119, Byte), CType(119, Byte), CType(119, Byte))
-            txtOPT_OUT.ForeColor = Color.FromArgb(CType(240, Byte), CType(240, Byte), CType(240, Byte))
+            chkOPT_OUT.ForeColor = Color.FromArgb(119, 119, 119)
+            txtOPT_OUT.ForeColor = Color.FromArgb(240, 240, 240)
 
             pfSet_IniFile("BIZMESSENGER", "OPT_OUT_USE", "NO", gs_IniFileName)
         End If

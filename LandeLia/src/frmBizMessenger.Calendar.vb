@@ -70,7 +70,7 @@ Partial Public Class frmBizMessenger
                 iSEL_ROW = CInt(sHOUR) + 1
                 iSEL_COL = 1
             Else
-                iSEL_ROW = CInt(CInt(sHOUR) - 11)
+                iSEL_ROW = CInt(sHOUR) - 11
                 iSEL_COL = 2
             End If
 

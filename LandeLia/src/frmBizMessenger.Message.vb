@@ -28,16 +28,13 @@ Partial Public Class frmBizMessenger
     End Sub
 
     Private Sub frmBizMessenger_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
-        Dim pNEW_LOCATION As Point
-
         cOp1.Get_SubFormStartPosition(pBizMessenserSize)
         ' When Direction is False the form is placed above the start point, raised by its own
         ' height.
         If cOp1.Direction = True Then
             Me.Location = cOp1.SubForm_StartPosition
         Else
-            pNEW_LOCATION = New Point(cOp1.SubForm_StartPosition.X, cOp1.SubForm_StartPosition.Y - pBizMessenserSize.Height)
-            Me.Location = pNEW_LOCATION
+            Me.Location = New Point(cOp1.SubForm_StartPosition.X, cOp1.SubForm_StartPosition.Y - pBizMessenserSize.Height)
         End If
 
         Me.Location = New Point(MainForm.Location.X, MainForm.Location.Y + MainForm.Size.Height)
@@ -46,8 +43,7 @@ Partial Public Class frmBizMessenger
         If cOp.Direction = True Then
             Me.Location = cOp.SubForm_StartPosition
         Else
-            pNEW_LOCATION = New Point(cOp.SubForm_StartPosition.X, cOp.SubForm_StartPosition.Y - pBizMessenserSize.Height)
-            Me.Location = pNEW_LOCATION
+            Me.Location = New Point(cOp.SubForm_StartPosition.X, cOp.SubForm_StartPosition.Y - pBizMessenserSize.Height)
         End If
     End Sub
 

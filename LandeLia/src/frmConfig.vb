@@ -94,8 +94,8 @@ Public Class frmConfig
 
             ' The shared config is updated too, so the running program sees the change without
             ' rereading the ini file.
-            pBCnf.AutoStart = CBool(chkAutoStart.Checked)
-            pBCnf.MaxWindow = CBool(chkMaxWindow.Checked)
+            pBCnf.AutoStart = chkAutoStart.Checked
+            pBCnf.MaxWindow = chkMaxWindow.Checked
 
             ' The first checked box maps to 1–4, otherwise 5. This must match the Select Case in
             ' Form_Clear.

@@ -627,9 +627,8 @@ Module mod_G_Function
     Public Function GET_FILESIZE(ByVal sFILE_PATH As String) As Long
         Try
             Dim pFileInfo As New IO.FileInfo(sFILE_PATH)
-            Dim lFILESIZE As Long = pFileInfo.Length
 
-            Return lFILESIZE
+            Return pFileInfo.Length
         Catch ex As Exception
             GET_FILESIZE = -1
             psLogFile_Write(Format(Date.Now, "yyyy-MM-dd HH:mm:ss") & " GET_FILESIZE 실행중 에러: [" & ex.Message & "]" & vbCrLf)
