@@ -67,36 +67,36 @@ Public Class clsOperation
     Public Sub KeyDn(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' The nested active control is resolved so that TypeName sees the focused field, not the
         ' form holding it.
-        Dim vfoc As Control = Get_ActCtl(sender)
-        Dim vfocsd As Control = TryCast(sender, Control)
-        If vfocsd Is Nothing Then
+        Dim vFocused As Control = Get_ActCtl(sender)
+        Dim vSender As Control = TryCast(sender, Control)
+        If vSender Is Nothing Then
             Exit Sub
         End If
 
-        Select Case TypeName(vfoc)
+        Select Case TypeName(vFocused)
             Case "TextBox", "RichTextBox"
-                Dim vTxt As Object = vfoc
+                Dim vTxt As Object = vFocused
                 Select Case e.KeyCode
                     Case Keys.Enter
-                        vfocsd.SelectNextControl(vTxt, True, True, True, True)
+                        vSender.SelectNextControl(vTxt, True, True, True, True)
                     Case Keys.Left
-                        If vTxt.SelectionStart = 0 Then vfocsd.SelectNextControl(vTxt, False, True, True, True)
+                        If vTxt.SelectionStart = 0 Then vSender.SelectNextControl(vTxt, False, True, True, True)
                     Case Keys.Up
-                        vfocsd.SelectNextControl(vTxt, False, True, True, True)
+                        vSender.SelectNextControl(vTxt, False, True, True, True)
                     Case Keys.Down
-                        vfocsd.SelectNextControl(vTxt, True, True, True, True)
+                        vSender.SelectNextControl(vTxt, True, True, True, True)
                     Case Keys.Right
-                        If vTxt.SelectionStart = vTxt.TextLength Then vfocsd.SelectNextControl(vTxt, True, True, True, True)
+                        If vTxt.SelectionStart = vTxt.TextLength Then vSender.SelectNextControl(vTxt, True, True, True, True)
                 End Select
             Case "RadioButton", "CheckBox"
-                With vfoc
+                With vFocused
                     Select Case e.KeyCode
                         Case Keys.Enter
-                            vfocsd.SelectNextControl(vfoc, True, True, True, True)
+                            vSender.SelectNextControl(vFocused, True, True, True, True)
                         Case Keys.Up
-                            vfocsd.SelectNextControl(vfoc, False, True, True, True)
+                            vSender.SelectNextControl(vFocused, False, True, True, True)
                         Case Keys.Down
-                            vfocsd.SelectNextControl(vfoc, True, True, True, True)
+                            vSender.SelectNextControl(vFocused, True, True, True, True)
                     End Select
                 End With
         End Select
@@ -107,11 +107,11 @@ Public Class clsOperation
     ''' has no active control.
     ''' </summary>
     Private Function Get_ActCtl(ByVal vCtl As Control) As Control
-        Dim vCconCtrl As ContainerControl = TryCast(vCtl, ContainerControl)
-        If vCconCtrl Is Nothing Then
+        Dim vContainer As ContainerControl = TryCast(vCtl, ContainerControl)
+        If vContainer Is Nothing Then
             Return vCtl
         Else
-            Dim ret As Control = vCconCtrl.ActiveControl
+            Dim ret As Control = vContainer.ActiveControl
             If TypeOf ret Is ContainerControl Then
                 Return Get_ActCtl(ret)
             Else

@@ -147,7 +147,7 @@ Partial Public Class frmBizMessenger
     Private Sub CALENDAR_SEARCH(ByVal grdCALENDAR As AxFPSpreadADO.AxfpSpread, _
                                 ByVal sYEAR As String, ByVal sMONTH As String, ByVal sDATE As String)
 
-        Dim sFIRSTDAY As Boolean = False
+        Dim bFIRSTDAY As Boolean = False
         Dim dtLAST As Date
         Dim dtSTART As Date
         Dim dtSEL As Date
@@ -171,13 +171,13 @@ Partial Public Class frmBizMessenger
 
                     ' The first weekday value, 0 to 6, always matches one column of row 1, so
                     ' numbering always starts in the first row.
-                    If sFIRSTDAY = False AndAlso (J = 1 And dtSTART.DayOfWeek = I - 1) Then
+                    If bFIRSTDAY = False AndAlso (J = 1 And dtSTART.DayOfWeek = I - 1) Then
 
-                        sFIRSTDAY = True
+                        bFIRSTDAY = True
 
                     End If
 
-                    If sFIRSTDAY = True Then
+                    If bFIRSTDAY = True Then
 
                         ' Six rows are enough: a 31-day month that starts on a Saturday ends at
                         ' cell 37, in row 6.
@@ -279,7 +279,7 @@ Partial Public Class frmBizMessenger
         End Try
     End Sub
 
-    Private Sub TEXTBOX_Agent(ByVal sender As Object, ByVal e As KeyPressEventArgs) _
+    Private Sub TEXTBOX_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) _
                               Handles TxtSEND_YEAR.KeyPress, TxtSEND_MONTH.KeyPress, TxtSEND_DAY.KeyPress
 
         Dim txtINPUT As TextBox
@@ -356,7 +356,7 @@ Partial Public Class frmBizMessenger
 
                 End Select
             Catch ex As Exception
-                psLogFile_Write(DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") + " TEXTBOX_Agent 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
+                psLogFile_Write(DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") + " TEXTBOX_KeyPress 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
             End Try
 
         End If
@@ -364,7 +364,7 @@ Partial Public Class frmBizMessenger
 
     End Sub
 
-    Private Sub BtnDEDUCT_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
+    Private Sub BtnADD_DEDUCT_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
                                     Handles BtnSEND_YEAR_ADD.MouseDown, BtnSEND_YEAR_DEDUCT.MouseDown, _
                                     BtnSEND_MONTH_ADD.MouseDown, BtnSEND_MONTH_DEDUCT.MouseDown, _
                                     BtnSEND_DAY_ADD.MouseDown, BtnSEND_DAY_DEDUCT.MouseDown
@@ -380,11 +380,11 @@ Partial Public Class frmBizMessenger
 
             End Select
         Catch ex As Exception
-            Call psLogFile_Write(Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + " BtnDEDUCT_MouseDown 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
+            Call psLogFile_Write(Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + " BtnADD_DEDUCT_MouseDown 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
         End Try
     End Sub
 
-    Private Sub BtnDEDUCT_MouseUpLeave(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub BtnADD_DEDUCT_MouseUpLeave(ByVal sender As Object, ByVal e As System.EventArgs) _
                                        Handles BtnSEND_YEAR_ADD.MouseUp, BtnSEND_YEAR_DEDUCT.MouseUp, _
                                        BtnSEND_MONTH_ADD.MouseUp, BtnSEND_MONTH_DEDUCT.MouseUp, _
                                        BtnSEND_DAY_ADD.MouseUp, BtnSEND_DAY_DEDUCT.MouseUp, _
@@ -400,11 +400,11 @@ Partial Public Class frmBizMessenger
                     BtnClick.BackgroundImage = My.Resources.ResVelneNor.sms_pop_day_high_Up
             End Select
         Catch ex As Exception
-            Call psLogFile_Write(Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + " BtnDEDUCT_MouseUpLeave 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
+            Call psLogFile_Write(Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + " BtnADD_DEDUCT_MouseUpLeave 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
         End Try
     End Sub
 
-    Private Sub BtnDEDUCT_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub BtnADD_DEDUCT_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) _
                                      Handles BtnSEND_YEAR_ADD.MouseHover, BtnSEND_YEAR_DEDUCT.MouseHover, _
                                      BtnSEND_MONTH_ADD.MouseHover, BtnSEND_MONTH_DEDUCT.MouseHover, _
                                      BtnSEND_DAY_ADD.MouseHover, BtnSEND_DAY_DEDUCT.MouseHover
@@ -417,7 +417,7 @@ Partial Public Class frmBizMessenger
                     BtnClick.BackgroundImage = My.Resources.ResVelneNor.sms_pop_day_high_Mo
             End Select
         Catch ex As Exception
-            Call psLogFile_Write(Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + " BtnDEDUCT_MouseHover 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
+            Call psLogFile_Write(Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + " BtnADD_DEDUCT_MouseHover 실행중 에러: [" + ex.Message + "]" + ControlChars.NewLine)
         End Try
     End Sub
 
