@@ -2,7 +2,7 @@ Public Class frmAbout
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The designer text is replaced with the assembly's product version, so the label follows
         ' the build.
-        lblVersion.Text = "Ver " & Application.ProductVersion.ToString
+        lblVersion.Text = "Ver " & Application.ProductVersion
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click

@@ -108,7 +108,7 @@ Public Class frmExcelImport
     Private Sub btnEXCEL_IMPORT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEXCEL_IMPORT.Click
         Dim sPHONE As String = String.Empty
         Dim sNAME As String = String.Empty
-        Dim dcDATACOLUMN As DataColumn = New DataColumn
+        Dim dcDATACOLUMN As DataColumn
 
 
         '데이터 테이블에 열과 행을 추가한다.
