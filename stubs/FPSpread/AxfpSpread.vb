@@ -24,6 +24,9 @@ Namespace AxFPSpreadADO
         ' The active cell as LeaveCell last reported it; row 0 when there is none.
         Private iLAST_COL As Integer
         Private iLAST_ROW As Integer
+        ' Mono's grid hands a key on to the editing box, when there is one, before its own OnKeyDown
+        ' or OnKeyPress: set once the box has raised the event for the key in hand.
+        Private bBOX_RAISED As Boolean
 
         Public Sub New()
             AllowUserToAddRows = False
@@ -271,14 +274,20 @@ Namespace AxFPSpreadADO
             AddHandler e.Control.KeyDown, AddressOf Cell_KeyDown
         End Sub
 
-        ' A key that starts editing has already reached the editing box, which raised the event.
+        Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+            bBOX_RAISED = False
+            Return MyBase.ProcessKeyEventArgs(m)
+        End Function
+
+        ' A key that starts editing, or comes while editing, has already reached the editing box,
+        ' which raised the event, even if the handler has ended the edit since.
         Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
-            If Not IsCurrentCellInEditMode Then Cell_KeyPress(Me, e)
+            If Not bBOX_RAISED Then Cell_KeyPress(Me, e)
             If Not e.Handled Then MyBase.OnKeyPress(e)
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
-            If Not IsCurrentCellInEditMode Then Cell_KeyDown(Me, e)
+            If Not bBOX_RAISED Then Cell_KeyDown(Me, e)
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
 
@@ -291,12 +300,14 @@ Namespace AxFPSpreadADO
         End Function
 
         Private Sub Cell_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+            bBOX_RAISED = sender IsNot Me
             Dim pARGS As New _DSpreadEvents_KeyPressEvent(AscW(e.KeyChar))
             RaiseEvent KeyPressEvent(Me, pARGS)
             If pARGS.keyAscii = 0 Then e.Handled = True
         End Sub
 
         Private Sub Cell_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            bBOX_RAISED = sender IsNot Me
             Dim pARGS As New _DSpreadEvents_KeyDownEvent(CInt(e.KeyCode), CInt(e.Modifiers) >> 16)
             RaiseEvent KeyDownEvent(Me, pARGS)
             If pARGS.keyCode = 0 Then

@@ -72,6 +72,21 @@ Public Class GridTests
         Assert.Equal("0/1", Count())
     End Sub
 
+    ' Ctrl+V in a phone cell being edited: Mono's grid hands the key to the editing box, then to its
+    ' own OnKeyDown. One copied line adds one row, before the blank entry row.
+    <Fact>
+    Public Sub CtrlV_InEditedCell_PastesEachLineOnce()
+        AddTwo()
+        Clipboard.SetText("01012340003" & vbTab & "D3" & vbCrLf)
+        pfmBIZ.fpsCUST_LIST.SetActiveCell(2, 1)
+        pfmBIZ.fpsCUST_LIST.BeginEdit(True)
+        For Each pTARGET As Control In {pfmBIZ.fpsCUST_LIST.EditingControl, pfmBIZ.fpsCUST_LIST}
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pTARGET, {New KeyEventArgs(Keys.Control Or Keys.V)})
+        Next
+        Assert.Equal(4, pfmBIZ.fpsCUST_LIST.MaxRows)
+        Assert.Equal("010-1234-0003 D3", Cell(pfmBIZ.fpsCUST_LIST, 2, 3) & " " & Cell(pfmBIZ.fpsCUST_LIST, 3, 3))
+    End Sub
+
     ' February 2026 starts on a Sunday and ends on Saturday the 28th, in the fourth row. Minutes
     ' go up to the next five.
     <Fact>
