@@ -291,8 +291,15 @@ Namespace AxFPSpreadADO
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
 
-        ' Enter ends the edit and stays on the cell; the handlers see it as keyAscii 13.
+        ' Enter ends the edit and stays on the cell; the handlers see it as keyAscii 13. Escape in an
+        ' edit puts the cell's text back, and the grid takes the keyboard back from the closed edit box,
+        ' on which Mono's grid leaves it.
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+            If keyData = Keys.Escape AndAlso IsCurrentCellInEditMode Then
+                MyBase.ProcessDialogKey(keyData)
+                Focus()
+                Return True
+            End If
             If keyData <> Keys.Enter Then Return MyBase.ProcessDialogKey(keyData)
             EndEdit()
             Cell_KeyPress(Me, New KeyPressEventArgs(ChrW(13)))

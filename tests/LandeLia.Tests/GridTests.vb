@@ -87,6 +87,24 @@ Public Class GridTests
         Assert.Equal("010-1234-0003 D3", Cell(pfmBIZ.fpsCUST_LIST, 2, 3) & " " & Cell(pfmBIZ.fpsCUST_LIST, 3, 3))
     End Sub
 
+    ' Escape in a phone cell being edited, as Mono's message loop hands it to the editing box: the
+    ' text is put back and the grid keeps the keyboard, so the next key reaches it.
+    <Fact>
+    Public Sub Escape_InEditedCell_KeepsFocusOnGrid()
+        pfmBIZ.TmrLogIn.Interval = Integer.MaxValue   ' no login here
+        pfmBIZ.Show()
+        AddTwo()
+        pfmBIZ.fpsCUST_LIST.SetActiveCell(2, 1)
+        pfmBIZ.fpsCUST_LIST.Focus()
+        pfmBIZ.fpsCUST_LIST.BeginEdit(True)
+        pfmBIZ.fpsCUST_LIST.EditingControl.Text = "5"
+        Dim pESCAPE As Message = Message.Create(pfmBIZ.fpsCUST_LIST.EditingControl.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+        pfmBIZ.fpsCUST_LIST.EditingControl.PreProcessMessage(pESCAPE)
+        Application.DoEvents()
+        Assert.Equal("010-1234-5678", Cell(pfmBIZ.fpsCUST_LIST, 2, 1))
+        Assert.True(pfmBIZ.fpsCUST_LIST.Focused)
+    End Sub
+
     ' February 2026 starts on a Sunday and ends on Saturday the 28th, in the fourth row. Minutes
     ' go up to the next five.
     <Fact>
